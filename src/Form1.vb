@@ -24,6 +24,12 @@ Public Class Form1
     Private WithEvents timer As Timer
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Until the program is unlocked, the Unlock window comes before anything else.
+        If Not secure.IsUnlocked() Then
+            secure.ShowDialog()
+            ' Mono re-enables the forms that a dialog disabled only when it closes, and Cancel hides it.
+            Me.Enabled = True
+        End If
         ' Idle form is a one-pixel strip across the primary screen width.
         Me.Size = New Size(screenSize.Width, 1)
         timeCount = CAPTURE_INTERVAL
@@ -61,7 +67,7 @@ Public Class Form1
         TopMost = False
     End Sub
 
-    Private Sub SNAPSHOTTING()
+    Private Sub SNAPSHOTTING(ByVal sender As Object, ByVal e As EventArgs)
 
         ' Only the first tick of a fresh countdown expands the form to full screen.
         If timeCount = CAPTURE_INTERVAL AndAlso Me.isRunning = False Then 'START!
@@ -100,6 +106,16 @@ Public Class Form1
     End Sub
     Private Sub SnapSequence()
         'SNAP
+        Dim snapshot As New Bitmap(screenSize.Width, screenSize.Height)
+        Using g As Graphics = Graphics.FromImage(snapshot)
+            g.CopyFromScreen(screenSize.Location, Point.Empty, screenSize.Size)
+        End Using
+        Picturebox1.Image = snapshot
+    End Sub
+
+    Private Sub Picturebox1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Picturebox1.Click
+        ' Owned by Form1, so it stays in front when Form1 raises itself.
+        resizer.Show(Me)
     End Sub
 
 

@@ -20,11 +20,15 @@ Public Class resizer
     End Sub
 
     Private Sub ReloadOriginalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReloadOriginalToolStripMenuItem.Click
-        ' An empty Picture1 clears Form1's picture.
+        ' Picture1 holds Form1's picture as it was when the window opened.
         Form1.Picturebox1.Image = Picture1.Image
     End Sub
 
     Private Sub resizer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Picture1.Image = Form1.Picturebox1.Image
+    End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
     End Sub
 End Class

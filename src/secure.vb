@@ -24,6 +24,15 @@ Public Class secure
         Me.Hide()
     End Sub
 
+    ''' <summary>
+    ''' True once saveinfo has written the name.
+    ''' </summary>
+    Public Shared Function IsUnlocked() As Boolean
+        Using rgkeyatl1 As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Snapshot Magic\\Username")
+            Return rgkeyatl1 IsNot Nothing AndAlso rgkeyatl1.GetValue("84rtyqshg") IsNot Nothing
+        End Using
+    End Function
+
     Public Sub saveinfo()
         ' Names are joined without a space: "Jo" and "Ng" give "JoNg".
         Dim username As String = firstnamebox.Text.ToString + secndnambox.Text.ToString

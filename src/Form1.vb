@@ -56,6 +56,7 @@ Public Class Form1
             Me.timer.Enabled = False
             Me.isPaused = True
             Me.isRunning = False
+            StopupSequence()
         End If
     End Sub
     ''' <summary>

@@ -35,14 +35,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub EscapeDuringARunPausesIt()
+    Sub EscapeDuringARunStopsItAndLeavesTheStrip()
         OnUiThread(Sub()
                        Dim form1 = StartForm1("foo")
                        PumpUntil(Function() Field(Of Boolean)(form1, "isRunning"), 3)
                        PressKey(form1.WebBrowser1, Keys.Escape)
-                       PumpUntil(Function() Field(Of Boolean)(form1, "isPaused"), 2)
+                       PumpUntil(Function() False, 2)
                        Assert.False(TimerOf(form1).Enabled)
-                       Assert.True(Field(Of Boolean)(form1, "isPaused"))
+                       Assert.NotEqual(screenSize, form1.Size)
+                       Assert.Equal(10, Field(Of Integer)(form1, "timeCount"))
                    End Sub)
     End Sub
 End Class

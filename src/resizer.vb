@@ -6,12 +6,12 @@ Public Class resizer
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim newsize As String = ComboBox1.Text
         ' "New Size" is the starting text, meaning no size was picked.
-        If newsize = "New Size".ToString Then
+        If newsize = "New Size" Then
             MsgBox("Please select a new size.")
             Exit Sub
         End If
         ' The percentage is passed through Form1's szrTextBox before ResizeImage is called.
-        Form1.szrTextBox.Text = newsize.ToString
+        Form1.szrTextBox.Text = newsize
         Form1.ResizeImage()
     End Sub
 

@@ -20,11 +20,11 @@ Partial Public Class Form1
     Private Sub ToBrowser()
         ' Stops the timer so no capture tick fires while the search view fills the screen.
         Me.timer.Stop()
-        Dim searchKeywords As New StringBuilder("http://www")
-        searchKeywords.Append(SEARCH_DOMAIN).Append("/").Append(tagQuery)
+        Dim searchUrl As New StringBuilder("http://www")
+        searchUrl.Append(SEARCH_DOMAIN).Append("/").Append(tagQuery)
 
         Me.Size = New Size(screenSize.Width, screenSize.Height)
-        WebBrowser1.Navigate(searchKeywords.ToString())
+        WebBrowser1.Navigate(searchUrl.ToString())
     End Sub
 
     ''' <summary>
